@@ -1,0 +1,41 @@
+Option Explicit On
+
+Imports Inventor
+Imports System.Windows.Forms
+
+''' <summary>
+''' Component names are declared without a type, so they are Object and any value is accepted at
+''' the call site.
+''' </summary>
+Public Interface ICadComponent
+
+	Default ReadOnly Property InventorComponent(ByVal componentName) As ComponentOccurrence
+
+	Property IsActive(ByVal componentName) As Boolean
+	Property Activity(ByVal componentName) As Boolean
+	Property iCompoIsActive(ByVal componentName) As Boolean
+	Property iComponentIsActive(ByVal componentName) As Boolean
+	Property Color(ByVal componentName) As String
+	Property Visible(ByVal componentName) As Boolean
+
+	Property SkipDocumentSave() As Boolean
+
+	Sub Suppress(ByVal componentName)
+	Sub Unsuppress(ByVal componentName)
+	Sub AddDrawingName(ByVal drawingFileName As String)
+	''' <summary>
+	''' Nothing assigned to a Boolean is False, so ignoreError is False when omitted.
+	''' </summary>
+	Sub Replace(ByVal componentName, _
+			 ByVal newFileName As String, ByVal replaceAll As Boolean, _
+			 Optional ByVal ignoreError As Boolean = Nothing)
+
+	''' <summary>
+	''' customInput is a ParamArray and may be empty.
+	''' </summary>
+	Sub ReplaceiPart(ByVal componentName, ByVal newFileName As String, ByVal replaceAll As Boolean, _
+		  ByVal rowSpec, ByVal ParamArray customInput() As Object)
+
+	Sub ReplaceBySuppression(ByVal componentNameA, ByVal componentNameB)
+
+End Interface

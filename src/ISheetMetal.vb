@@ -1,0 +1,22 @@
+Option Explicit On
+
+Imports Inventor
+Imports System.Windows.Forms
+
+Public Interface ISheetMetal
+
+	''' <summary>
+	''' Nothing assigned to a Double is 0.0, so omitting kFactor passes zero.
+	''' </summary>
+	Sub SetActiveStyle(ByVal styleName As String, _
+					   Optional ByVal kFactor As Double = Nothing)
+
+	Function GetActiveStyle() As String
+
+	Property ActiveKFactor() As Double
+
+	ReadOnly Property FlatExtentsLength As Double
+	ReadOnly Property FlatExtentsWidth As Double
+	ReadOnly Property FlatExtentsArea() As Double
+
+End Interface
