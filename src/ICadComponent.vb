@@ -4,8 +4,7 @@ Imports Inventor
 Imports System.Windows.Forms
 
 ''' <summary>
-''' Component names are declared without a type, so they are Object and any value is accepted at
-''' the call site.
+''' Component names are Object, so any value is accepted at the call site.
 ''' </summary>
 Public Interface ICadComponent
 
@@ -26,15 +25,15 @@ Public Interface ICadComponent
 	''' <summary>
 	''' Nothing assigned to a Boolean is False, so ignoreError is False when omitted.
 	''' </summary>
-	Sub Replace(ByVal componentName, _
+	Sub Replace(ByVal componentName As Object, _
 			 ByVal newFileName As String, ByVal replaceAll As Boolean, _
 			 Optional ByVal ignoreError As Boolean = Nothing)
 
 	''' <summary>
 	''' customInput is a ParamArray and may be empty.
 	''' </summary>
-	Sub ReplaceiPart(ByVal componentName, ByVal newFileName As String, ByVal replaceAll As Boolean, _
-		  ByVal rowSpec, ByVal ParamArray customInput() As Object)
+	Sub ReplaceiPart(ByVal componentName As Object, ByVal newFileName As String, ByVal replaceAll As Boolean, _
+		  ByVal rowSpec As Object, ByVal ParamArray customInput() As Object)
 
 	Sub ReplaceBySuppression(ByVal componentNameA, ByVal componentNameB)
 

@@ -11,10 +11,9 @@ Public Interface ICadDoc
 
 	ReadOnly Property Path() As String
 	''' <summary>
-	''' This is the default property, so doc() reads it. withExtension is False unless it is
-	''' passed.
+	''' withExtension is False unless it is passed.
 	''' </summary>
-	Default ReadOnly Property FileName(Optional ByVal withExtension As Boolean = False) As String
+	ReadOnly Property FileName(Optional ByVal withExtension As Boolean = False) As String
 
 	ReadOnly Property PathAndFileName(Optional ByVal withExtension As Boolean = False) As String
 

@@ -10,8 +10,8 @@ Public Interface ICadWorkPlane
 	''' <summary>
 	''' objectB and objectC default to Nothing, so one to three defining objects may be passed.
 	''' </summary>
-	Sub Redefine(ByVal workPlaneName As String, ByVal objectA, _
-			 Optional ByVal objectB = Nothing, Optional ByVal objectC = Nothing)
+	Sub Redefine(ByVal workPlaneName As String, ByVal objectA As Object, _
+			 Optional ByVal objectB As Object = Nothing, Optional ByVal objectC As Object = Nothing)
 
 	''' <summary>
 	''' Takes nine numbers: the origin, then the x axis, then the y axis, each given as X, Y, Z.

@@ -47,15 +47,15 @@ Public Interface ILowLevelSupport
 		As Object
 
 	''' <summary>
-	''' RunRule overloads vary by an optional untyped compoOrDocName and an optional
+	''' RunRule overloads vary by an optional Object compoOrDocName and an optional
 	''' NameValueMap of arguments. Every form returns Integer.
 	''' </summary>
 	Function RunRule(ByVal ruleName As String) As Integer
-	Function RunRule(ByVal compoOrDocName, ByVal ruleName As String) As Integer
+	Function RunRule(ByVal compoOrDocName As Object, ByVal ruleName As String) As Integer
 	Function RunExternalRule(ByVal ruleName As String) As Integer
 
 	Function RunRule(ByVal ruleName As String, ByVal ruleArguments As NameValueMap) As Integer
-	Function RunRule(ByVal compoOrDocName, ByVal ruleName As String, _
+	Function RunRule(ByVal compoOrDocName As Object, ByVal ruleName As String, _
 					 ByVal ruleArguments As NameValueMap) As Integer
 	Function RunExternalRule(ByVal ruleName As String, _
 				ByVal ruleArguments As NameValueMap) As Integer

@@ -8,14 +8,14 @@ Public Interface IMultiValueParam
 	''' args is a ParamArray, so list values are passed inline.
 	''' </summary>
 	Sub SetList(ByVal paramName As String, ByVal ParamArray args() As Object)
-	Sub SetListInCompo(ByVal compoName, ByVal paramName As String, ByVal ParamArray args() As Object)
-	Sub SetListInComponent(ByVal compoName, ByVal paramName As String, ByVal ParamArray args() As Object)
+	Sub SetListInCompo(ByVal compoName As Object, ByVal paramName As String, ByVal ParamArray args() As Object)
+	Sub SetListInComponent(ByVal compoName As Object, ByVal paramName As String, ByVal ParamArray args() As Object)
 
 	Default Property List(ByVal paramName As String) As IList
-	Default Property List(ByVal compoOrDocName, ByVal paramName As String) As IList
+	Default Property List(ByVal compoOrDocName As Object, ByVal paramName As String) As IList
 
-	Property ListInCompo(ByVal compoName, ByVal paramName As String) As IList
-	Property ListInComponent(ByVal compoName, ByVal paramName As String) As IList
+	Property ListInCompo(ByVal compoName As Object, ByVal paramName As String) As IList
+	Property ListInComponent(ByVal compoName As Object, ByVal paramName As String) As IList
 	''' <summary>
 	''' tolerance is 1.0E-07 when omitted, and the found value comes back as Object.
 	''' </summary>

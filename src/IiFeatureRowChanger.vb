@@ -11,7 +11,7 @@ Public Interface IiFeatureRowChanger
 	''' <summary>
 	''' Unlike the iPart changer, this takes a String feature name and no custom input.
 	''' </summary>
-	Sub ChangeRow(ByVal featureName As String, ByVal rowSpec)
+	Sub ChangeRow(ByVal featureName As String, ByVal rowSpec As Object)
 
 	Function FindRow(ByVal featureName As String, _
 					 ByVal ParamArray sizeArgs As Object()) As Integer

@@ -7,18 +7,18 @@ Public Interface IiPartRowChanger
 	Property Tolerance As Double
 
 	''' <summary>
-	''' rowSpec is untyped. customInput is a ParamArray and may be empty.
+	''' rowSpec is Object. customInput is a ParamArray and may be empty.
 	''' </summary>
-	Sub ChangeRow(ByVal componentName, ByVal rowSpec, ByVal ParamArray customInput() As Object)
+	Sub ChangeRow(ByVal componentName As Object, ByVal rowSpec As Object, ByVal ParamArray customInput() As Object)
 
 	''' <summary>
 	''' Takes two conditions, each made of a parameter name, an operator string and a Double
 	''' value.
 	''' </summary>
-	Sub ChangeRowByTwoSizes(ByVal componentName, _
+	Sub ChangeRowByTwoSizes(ByVal componentName As Object, _
 						 ByVal paramName1 As String, ByVal op1 As String, ByVal paramVal1 As Double, _
 						 ByVal paramName2 As String, ByVal op2 As String, ByVal paramVal2 As Double)
-	Function FindRow(ByVal componentName, _
+	Function FindRow(ByVal componentName As Object, _
 					 ByVal ParamArray sizeArgs As Object()) As Integer
 
 	Function Members(ByVal componentName) As IEnumerable

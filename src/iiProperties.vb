@@ -3,8 +3,8 @@ Imports Inventor
 Imports System.Windows.Forms
 
 ''' <summary>
-''' Doc forms take a String name. Compo, Component and compoOrDocName forms take an untyped
-''' name, which is Object.
+''' Doc forms take a String name. Compo, Component and compoOrDocName forms take a name
+''' of type Object.
 ''' </summary>
 Public Interface IiProperties
 
@@ -13,12 +13,12 @@ Public Interface IiProperties
 	''' component or document.
 	''' </summary>
 	Default Property Value(ByVal setName As String, ByVal propName As String) As Object
-	Default Property Value(ByVal compoOrDocName, ByVal setName As String, ByVal propName As String) As Object
+	Default Property Value(ByVal compoOrDocName As Object, ByVal setName As String, ByVal propName As String) As Object
 
 	Property ValueInDoc(ByVal docName As String, ByVal setName As String, ByVal propName As String) As Object
 
-	Property ValueInCompo(ByVal compoName, ByVal setName As String, ByVal propName As String) As Object
-	Property ValueInComponent(ByVal compoName, ByVal setName As String, ByVal propName As String) As Object
+	Property ValueInCompo(ByVal compoName As Object, ByVal setName As String, ByVal propName As String) As Object
+	Property ValueInComponent(ByVal compoName As Object, ByVal setName As String, ByVal propName As String) As Object
 
 	Property Material() As String
 	Property Material(ByVal compoOrDocName) As String
