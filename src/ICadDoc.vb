@@ -19,7 +19,7 @@ Public Interface ICadDoc
 
 	Property WorkspacePath() As String
 
-	Function ChangeExtension(ByVal [extension] As String) As String
+	Function ChangeExtension(ByVal extension As String) As String
 
 	''' <summary>
 	''' Returns a Process rather than a success flag.
