@@ -23,11 +23,11 @@ Public Interface ICadComponent
 	Sub Unsuppress(ByVal componentName)
 	Sub AddDrawingName(ByVal drawingFileName As String)
 	''' <summary>
-	''' Nothing assigned to a Boolean is False, so ignoreError is False when omitted.
+	''' ignoreError is False when omitted.
 	''' </summary>
 	Sub Replace(ByVal componentName As Object, _
 			 ByVal newFileName As String, ByVal replaceAll As Boolean, _
-			 Optional ByVal ignoreError As Boolean = Nothing)
+			 Optional ByVal ignoreError As Boolean = False)
 
 	''' <summary>
 	''' customInput is a ParamArray and may be empty.

@@ -6,10 +6,10 @@ Imports System.Windows.Forms
 Public Interface ISheetMetal
 
 	''' <summary>
-	''' Nothing assigned to a Double is 0.0, so omitting kFactor passes zero.
+	''' Omitting kFactor passes zero.
 	''' </summary>
 	Sub SetActiveStyle(ByVal styleName As String, _
-					   Optional ByVal kFactor As Double = Nothing)
+					   Optional ByVal kFactor As Double = 0)
 
 	Function GetActiveStyle() As String
 
