@@ -1,7 +1,7 @@
 Option Explicit On
 
 ''' <summary>
-''' One test a job of ../shared/JOBS.md: each calls the library as a rule would, through the
+''' One test for each job of the library: each calls it as a rule would, through the
 ''' stand-in host, and checks what the host received.
 ''' </summary>
 Public Class JobTests
